@@ -139,7 +139,7 @@ Partial Class MainForm
     End Sub
 
     Private Sub Disconnect()
-        Port.Close()
+        Port?.Close()
         Port = Nothing
         lblDeviceName.Text = "Name:"
         lblSN.Text = "SN:"
