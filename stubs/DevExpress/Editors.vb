@@ -217,6 +217,16 @@ Namespace DevExpress.XtraEditors
                 Me.Value = CDec(value)
             End Set
         End Property
+
+        ''' <summary>
+        ''' Any change of the box's text marks it as the user's, so Value parses what the box shows: Mono's
+        ''' "changing text" flag stays set when the control writes the same text again, and would take the
+        ''' user's next change for its own.
+        ''' </summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            UserEdit = True
+            MyBase.OnTextChanged(e)
+        End Sub
     End Class
 
     Public Class CheckEdit
