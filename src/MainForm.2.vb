@@ -41,10 +41,6 @@ Partial Class MainForm
     Private Port As IO.Ports.SerialPort
     Private ReadOnly PortLock As New Object
     Private DeviceName As String = ""
-    ''' <summary>
-    ''' Width, height, durations and columns read so far by Download Set.
-    ''' </summary>
-    Private Received As List(Of Integer)
 
     ''' <summary>
     ''' The set in memory: SetX x SetY LEDs, five screens of 72 columns each, bit 0 of a column the
@@ -178,8 +174,12 @@ Partial Class MainForm
         Return String.Concat(registers.Take(16).Select(Function(r) ChrW((r >> 8) And &HFF) & ChrW(r And &HFF))).TrimEnd(ChrW(0))
     End Function
 
-    Private Sub ReadRegisters(address As Integer, count As Integer, task As String, Optional canal As Integer = 0)
-        SendMessage(New ModbusMessage With {.FunctionType = 3, .Address = address, .MessageLenght = count, .Task = task, .Canal = CByte(canal)})
+    ''' <summary>
+    ''' The registers read are added to received when given: Download Set's width, height, durations and
+    ''' columns read so far, handed on from request to request so that each download keeps its own.
+    ''' </summary>
+    Private Sub ReadRegisters(address As Integer, count As Integer, task As String, Optional canal As Integer = 0, Optional received As List(Of Integer) = Nothing)
+        SendMessage(New ModbusMessage With {.FunctionType = 3, .Address = address, .MessageLenght = count, .Task = task, .Canal = CByte(canal), .Data = If(received, New List(Of Integer))})
     End Sub
 
     Private Sub WriteRegisters(address As Integer, registers As Integer(), task As String, Optional canal As Integer = 0)
@@ -298,16 +298,14 @@ Partial Class MainForm
                     SetText("SET " & msg.Canal & " on the device holds no set")
                     Return
                 End If
-                Received = msg.Data
                 ShowProgress(1)
-                ReadRegisters(setNumber * 1000 + 10, Received(0), "ReadScreen", 1)
+                ReadRegisters(setNumber * 1000 + 10, msg.Data(0), "ReadScreen", 1, msg.Data)
             Case "ReadScreen"
-                Received.AddRange(msg.Data)
                 ShowProgress(1 + msg.Canal)
                 If msg.Canal < 5 Then
-                    ReadRegisters(msg.Address + 72, Received(0), "ReadScreen", msg.Canal + 1)
+                    ReadRegisters(msg.Address + 72, msg.Data(0), "ReadScreen", msg.Canal + 1, msg.Data)
                 Else
-                    Invoke(New MethodInvoker(Sub() LoadSet(Received)))
+                    Invoke(New MethodInvoker(Sub() LoadSet(msg.Data)))
                     ReadRegisters(20, 1, "ReadActive", setNumber)
                 End If
             Case "ReadActive"

@@ -33,7 +33,8 @@ Public Class TransferTests
             form.spDuration4.Value = 0
             form.chcActiveSet.Checked = False
             form.btnDownloadSet.PerformClick()
-            Assert.True(WaitFor(Function() form.meStatus.Text.Contains("SET 2 downloaded")))
+            form.btnDownloadSet.PerformClick()
+            Assert.True(WaitFor(Function() form.meStatus.Text.Split({"SET 2 downloaded"}, StringSplitOptions.None).Length = 3))
             Assert.Equal({3D, 16D, 1500D}, {form.spSizeX.Value, form.spSizeY.Value, form.spDuration4.Value})
             Assert.True(form.chcActiveSet.Checked)
             Assert.Equal("0000000000000001" & New String("0"c, 32), Grid(form))
