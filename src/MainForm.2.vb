@@ -583,7 +583,7 @@ Partial Class MainForm
         End If
     End Sub
 
-    Private Sub btnRefreshFiles_Click(sender As Object, e As EventArgs) Handles btnRefreshFiles.Click
+    Private Sub btnRefreshFiles_Click(sender As Object, e As EventArgs) Handles btnRefreshFiles.Click, txtPath.TextChanged
         cmbSETsFile.Properties.Items.Clear()
         If IO.Directory.Exists(txtPath.Text) Then
             cmbSETsFile.Properties.Items.AddRange(IO.Directory.GetFiles(txtPath.Text, "*.set").Select(AddressOf IO.Path.GetFileName).ToArray)

@@ -56,6 +56,11 @@ Public Class FileTests
             form.txtPath.Text = folder
             form.btnRefreshFiles.PerformClick()
             Assert.Equal({"a.set", "b.set"}, form.cmbSETsFile.Properties.Items.Cast(Of String).OrderBy(Function(n) n))
+
+            form.cmbSETsFile.SelectedIndex = 0
+            form.txtPath.Text = NewFolder()
+            form.btnOpenFile.PerformClick()
+            Assert.Contains("No set file chosen", form.meStatus.Text)
         End Using
     End Sub
 
