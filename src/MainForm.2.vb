@@ -600,7 +600,12 @@ Partial Class MainForm
         If SFDMaster.ShowDialog(Me) <> DialogResult.OK Then Return
         Dim lines As New List(Of String) From {SetX & " " & SetY, String.Join(" ", Durations.Select(Function(d) CInt(d.Value)))}
         lines.AddRange(Screens.Select(Function(columns) String.Join(" ", columns.Take(SetX))))
-        IO.File.WriteAllLines(SFDMaster.FileName, lines)
+        Try
+            IO.File.WriteAllLines(SFDMaster.FileName, lines)
+        Catch ex As Exception
+            SetText("Cannot save " & SFDMaster.FileName & ": " & ex.Message)
+            Return
+        End Try
         txtPath.Text = IO.Path.GetDirectoryName(SFDMaster.FileName)
         btnRefreshFiles_Click(sender, e)
         SetText("Set saved to " & SFDMaster.FileName)
@@ -611,8 +616,13 @@ Partial Class MainForm
             SetText("No set file chosen")
             Return
         End If
-        Dim text As String = IO.File.ReadAllText(IO.Path.Combine(txtPath.Text, cmbSETsFile.Text))
-        LoadSet(text.Split({" "c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Select(AddressOf Integer.Parse).ToList)
+        Try
+            Dim text As String = IO.File.ReadAllText(IO.Path.Combine(txtPath.Text, cmbSETsFile.Text))
+            LoadSet(text.Split({" "c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Select(AddressOf Integer.Parse).ToList)
+        Catch ex As Exception
+            SetText("Cannot open " & cmbSETsFile.Text & ": " & ex.Message)
+            Return
+        End Try
         SetText("Set opened from " & cmbSETsFile.Text)
     End Sub
 

@@ -21,6 +21,11 @@ Public Class FileTests
                                                  CType(dialog.AcceptButton, Button).PerformClick()
                                              End Sub)
             Assert.Equal({"round.set"}, form.cmbSETsFile.Properties.Items.Cast(Of String))
+            ClickAndAnswer(form.btnSaveFile, Sub(dialog)
+                                                 dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = "/proc/round.set"
+                                                 CType(dialog.AcceptButton, Button).PerformClick()
+                                             End Sub)
+            Assert.Contains("Cannot save /proc/round.set", form.meStatus.Text)
 
             MakeSet(form, 5, 5)
             form.spDuration3.Value = 0
@@ -58,6 +63,8 @@ Public Class FileTests
             Assert.Equal({"a.set", "b.set"}, form.cmbSETsFile.Properties.Items.Cast(Of String).OrderBy(Function(n) n))
 
             form.cmbSETsFile.SelectedIndex = 0
+            form.btnOpenFile.PerformClick()
+            Assert.Contains("Cannot open " & form.cmbSETsFile.Text, form.meStatus.Text)
             form.txtPath.Text = NewFolder()
             form.btnOpenFile.PerformClick()
             Assert.Contains("No set file chosen", form.meStatus.Text)
